@@ -16,6 +16,7 @@ Public Partial Class EMR_Vitals
     Protected Sub Page_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Dim _genFun As New GenFunction
         _genFun.CheckSession()
+        DisableControls()
         If Not IsPostBack Then
             FillVitals()
         Else

@@ -4,6 +4,7 @@ Option Explicit On
 Namespace ASP
     Partial Public Class emr_vitals_aspx
         Inherits Global.EMR_Vitals
+        Implements System.Web.SessionState.IRequiresSessionState
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control162() As System.Web.UI.HtmlControls.HtmlTableCell
