@@ -60,7 +60,7 @@ Namespace ASP
             Dim container As RepeaterItem = CType(literal.BindingContainer, RepeaterItem)
             ' A null user shows nothing. Otherwise the name is proper-cased, each word capitalised
             ' and the rest lowercased.
-            literal.SetDataBoundString(0, Convert.ToString(IIf(IsDBNull(container.DataItem("USERNAME")), "", "By " & StrConv(CStr(container.DataItem("USERNAME")), VbStrConv.ProperCase)), CultureInfo.CurrentCulture))
+            literal.SetDataBoundString(0, Convert.ToString(If(IsDBNull(container.DataItem("USERNAME")), "", "By " & StrConv(CStr(container.DataItem("USERNAME")), VbStrConv.ProperCase)), CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()>
