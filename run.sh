@@ -45,7 +45,9 @@ case "${1:-}" in
     test)
         start
         trap stop EXIT
-        dotnet test tests/Vitals.Tests.vbproj -nologo
+        mkdir -p "$logs"
+        dotnet test tests/Vitals.Tests.vbproj -nologo | tee "$logs/test.log"
+        sed -n 's/.*Failed: *\([0-9]*\), Passed: *\([0-9]*\).*/\2 passed, \1 failed/p' "$logs/test.log"
         ;;
     *) echo "usage: $0 start|stop|test" >&2; exit 2 ;;
 esac
