@@ -1,7 +1,3 @@
-Imports OpenQA.Selenium
-Imports OpenQA.Selenium.Chrome
-Imports OpenQA.Selenium.Support.UI
-
 ''' <summary>The page's client side, in headless Chromium (Debian's chromium and chromedriver).</summary>
 Public Class BrowserTests
     Implements IDisposable
