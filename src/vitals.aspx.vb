@@ -55,6 +55,11 @@ Public Partial Class EMR_Vitals
             End If
             Return True
         Catch ex As Exception
+            With New GenFunction
+                .AddToLogFile((("Method : " _
+                                & (Reflection.MethodBase.GetCurrentMethod.Name & (" , Exception: " _
+                                & (ex.Message & (" Exception Path : " & Web.HttpContext.Current.Request.RawUrl)))))), ex, "", "")
+            End With
             Return False
         End Try
     End Function
@@ -316,7 +321,7 @@ Public Partial Class EMR_Vitals
                 End If
                 If _dr.Length > 0 Then
                     With rptVitals1.Controls(0).Controls(0)
-                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(_dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
+                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(IsDBNull(_dr(0)("Temperature")) OrElse _dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
                         DirectCast(.FindControl("txtPulse"), HtmlInputText).Value = IIf(_dr(0)("Pulse") = 0, "", _dr(0)("Pulse"))
                         DirectCast(.FindControl("txtResp"), HtmlInputText).Value = IIf(_dr(0)("Respiration") = 0, "", _dr(0)("Respiration"))
                         DirectCast(.FindControl("txtSbp"), HtmlInputText).Value = IIf(_dr(0)("SBP") = 0, "", _dr(0)("SBP"))
@@ -370,7 +375,7 @@ Public Partial Class EMR_Vitals
                 End If
                 If _dr.Length > 0 Then
                     With rptVitals1.Controls(0).Controls(0)
-                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(_dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
+                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(IsDBNull(_dr(0)("Temperature")) OrElse _dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
                         DirectCast(.FindControl("txtPulse"), HtmlInputText).Value = IIf(_dr(0)("Pulse") = 0, "", _dr(0)("Pulse"))
                         DirectCast(.FindControl("txtResp"), HtmlInputText).Value = IIf(_dr(0)("Respiration") = 0, "", _dr(0)("Respiration"))
                         DirectCast(.FindControl("txtSbp"), HtmlInputText).Value = IIf(_dr(0)("SBP") = 0, "", _dr(0)("SBP"))
@@ -449,7 +454,7 @@ Public Partial Class EMR_Vitals
                     Me.hidNaCode.Value = _NaCode.Value
                     Me.hidsSlno.Value = e.CommandArgument.ToString
                     With rptVitals1.Controls(0).Controls(0)
-                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(_dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
+                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(IsDBNull(_dr(0)("Temperature")) OrElse _dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
                         DirectCast(.FindControl("txtPulse"), HtmlInputText).Value = IIf(_dr(0)("Pulse") = 0, "", _dr(0)("Pulse"))
                         DirectCast(.FindControl("txtResp"), HtmlInputText).Value = IIf(_dr(0)("Respiration") = 0, "", _dr(0)("Respiration"))
                         DirectCast(.FindControl("txtSbp"), HtmlInputText).Value = IIf(_dr(0)("SBP") = 0, "", _dr(0)("SBP"))
@@ -493,7 +498,7 @@ Public Partial Class EMR_Vitals
                 If _dr.Length > 0 Then
                     Me.hidMode.Value = ""
                     With rptVitals1.Controls(0).Controls(0)
-                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(_dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
+                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(IsDBNull(_dr(0)("Temperature")) OrElse _dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
                         DirectCast(.FindControl("txtPulse"), HtmlInputText).Value = IIf(_dr(0)("Pulse") = 0, "", _dr(0)("Pulse"))
                         DirectCast(.FindControl("txtResp"), HtmlInputText).Value = IIf(_dr(0)("Respiration") = 0, "", _dr(0)("Respiration"))
                         DirectCast(.FindControl("txtSbp"), HtmlInputText).Value = IIf(_dr(0)("SBP") = 0, "", _dr(0)("SBP"))
@@ -574,7 +579,7 @@ Public Partial Class EMR_Vitals
                     Me.hidNaCode.Value = _NaCode.Value
                     Me.hidsSlno.Value = e.CommandArgument.ToString
                     With rptVitals1.Controls(0).Controls(0)
-                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(_dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
+                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(IsDBNull(_dr(0)("Temperature")) OrElse _dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
                         DirectCast(.FindControl("txtPulse"), HtmlInputText).Value = IIf(_dr(0)("Pulse") = 0, "", _dr(0)("Pulse"))
                         DirectCast(.FindControl("txtResp"), HtmlInputText).Value = IIf(_dr(0)("Respiration") = 0, "", _dr(0)("Respiration"))
                         DirectCast(.FindControl("txtSbp"), HtmlInputText).Value = IIf(_dr(0)("SBP") = 0, "", _dr(0)("SBP"))
@@ -618,7 +623,7 @@ Public Partial Class EMR_Vitals
                 If _dr.Length > 0 Then
                     Me.hidMode.Value = ""
                     With rptVitals1.Controls(0).Controls(0)
-                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(_dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
+                        DirectCast(.FindControl("txtTemp"), HtmlInputText).Value = IIf(IsDBNull(_dr(0)("Temperature")) OrElse _dr(0)("Temperature") = 0, "", _dr(0)("Temperature"))
                         DirectCast(.FindControl("txtPulse"), HtmlInputText).Value = IIf(_dr(0)("Pulse") = 0, "", _dr(0)("Pulse"))
                         DirectCast(.FindControl("txtResp"), HtmlInputText).Value = IIf(_dr(0)("Respiration") = 0, "", _dr(0)("Respiration"))
                         DirectCast(.FindControl("txtSbp"), HtmlInputText).Value = IIf(_dr(0)("SBP") = 0, "", _dr(0)("SBP"))

@@ -13,6 +13,8 @@ Public Class BrowserTests
         options.AddArguments("--headless", "--no-sandbox", "--disable-gpu", "--disable-quic", "--no-first-run", "--disable-background-networking", "--disable-component-update", "--disable-sync")
         _driver = New ChromeDriver(ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver"), options)
         _wait = New WebDriverWait(_driver, TimeSpan.FromSeconds(10))
+        ' A wait that reads an element while a postback replaces the page tries again.
+        _wait.IgnoreExceptionTypes(GetType(StaleElementReferenceException))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

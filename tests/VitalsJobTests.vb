@@ -58,6 +58,20 @@ Public Class VitalsJobTests
     End Sub
 
     <Fact>
+    Public Sub AReadingWithNoTemperatureRecordedShowsABlankCellKeepsTheOtherGridsAndEditsOrCopiesToAnEmptyBox()
+        Site.Query("INSERT INTO vitals (pt_no, us_code, visit_no, ent_date, temperature, pulse, spo2) VALUES (@p0, @p1, @p2, now(), NULL, 72, 97)", _pt, _userCode, _visit)
+        Dim html As String = OpenPage()
+
+        Assert.Matches("tdTemp[^>]*></td>.*tdPulse[^>]*>72<", GridRows(html, 1).Single())
+        Assert.Matches("tdSPO2[^>]*>97<", GridRows(html, 3).Single())
+        Assert.Matches("id=""rptVitals3_ctl00_txtComp15""[^<]* data-min=""95""", html)
+        For Each button As String In {"imgEdit", "ImgCopy"}
+            _user.Click("rptVitals1$ctl01$" & button)
+            Assert.Equal({"", "72", "97"}, {_user.Value("txtTemp"), _user.Value("txtPulse"), _user.Value("txtComp15")})
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AVisitDateThatIsNotDayMonthYearShowsThePageWithoutGrids()
         AddReading(_userCode, 0, 98.6D, 0, 0)
         _user.SignIn(_userCode, _doctor)

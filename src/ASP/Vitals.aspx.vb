@@ -684,12 +684,11 @@ Partial Class emr_vitals_aspx
 
         target = CType(sender, System.Web.UI.DataBoundLiteralControl)
         container = CType(target.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-        ' IIf evaluates both arguments before choosing, so Val runs on the temperature even when
-        ' the zero test selects the empty string. A stored zero therefore shows as a blank cell,
-        ' not "0". A text value such as "37.5" is read by Val with '.' as the decimal point
-        ' whatever the culture, and the result is then formatted with CurrentCulture, so it prints
-        ' as "37,5" under a comma-decimal culture.
-        target.SetDataBoundString(0, System.Convert.ToString(IIf(container.DataItem("Temperature") = 0, "", Val(container.DataItem("Temperature"))), System.Globalization.CultureInfo.CurrentCulture))
+        ' A temperature that was not recorded (null) or is stored as zero shows as a blank cell,
+        ' not "0": If runs Val only on the value it shows. A text value such as "37.5" is read by
+        ' Val with '.' as the decimal point whatever the culture, and the result is then
+        ' formatted with CurrentCulture, so it prints as "37,5" under a comma-decimal culture.
+        target.SetDataBoundString(0, System.Convert.ToString(If(IsDBNull(container.DataItem("Temperature")) OrElse container.DataItem("Temperature") = 0, "", Val(container.DataItem("Temperature"))), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _

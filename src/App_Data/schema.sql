@@ -4,7 +4,8 @@ CREATE TABLE IF NOT EXISTS users (
     username varchar(100) NOT NULL
 );
 
--- One reading a row. A value that was not entered is 0.
+-- One reading a row. The page stores 0 for a value that was not entered; a reading recorded
+-- elsewhere may leave its temperature NULL.
 CREATE TABLE IF NOT EXISTS vitals (
     na_slno serial PRIMARY KEY,
     na_code varchar(10) NOT NULL DEFAULT 'VT',
@@ -15,7 +16,7 @@ CREATE TABLE IF NOT EXISTS vitals (
     visit_date date,
     visit_status varchar(10),
     ent_date timestamp NOT NULL,
-    temperature numeric NOT NULL DEFAULT 0,
+    temperature numeric DEFAULT 0,
     pulse numeric NOT NULL DEFAULT 0,
     respiration numeric NOT NULL DEFAULT 0,
     sbp numeric NOT NULL DEFAULT 0,
