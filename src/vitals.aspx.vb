@@ -144,8 +144,8 @@ Public Partial Class EMR_Vitals
     Private Sub DisableControls()
         Try
 
-            Dim _Dto As New OpConsultBLL()
-            Dim _editable As Boolean = _Dto.IsEditable(Request("VisitNo"), Request("pt_no"), Request("DoCode"))
+            Dim _OpBO As New OpConsultBLL()
+            Dim _editable As Boolean = _OpBO.IsEditable(Request("VisitNo"), Request("pt_no"), Request("DoCode"))
             If Not _editable Then
                 RunScript("$(document).ready(function() {    $('input, select,  textarea').attr('disabled','disabled'); });")
 
@@ -254,7 +254,7 @@ Public Partial Class EMR_Vitals
 
             _dtAppointment = _OpBO.GetReconsultstatus(Request("VisitNo"), Request("DoCode"))
             If Not _dtAppointment Is Nothing AndAlso _dtAppointment.Rows.Count > 0 Then
-                If Not (Not (Not IsDBNull(_dtAppointment.Rows(0).Item("VSC_STATUS")) And Not IsDBNull(_dtAppointment.Rows(0).Item("RECONSULT"))) OrElse Not (_dtAppointment.Rows(0).Item("VSC_STATUS") = "C" And (_dtAppointment.Rows(0).Item("RECONSULT") = "Y"))) Then
+                If Not IsDBNull(_dtAppointment.Rows(0).Item("VSC_STATUS")) And Not IsDBNull(_dtAppointment.Rows(0).Item("RECONSULT")) AndAlso (_dtAppointment.Rows(0).Item("VSC_STATUS") = "C" And _dtAppointment.Rows(0).Item("RECONSULT") = "Y") Then
                     If Not _OpBO.ChangeReconsultStatus(Request("VisitNo"), Request("Docode")) Then
                         RunScript("ShowError('Error','Unable to update visit status');")
                     End If
@@ -296,7 +296,7 @@ Public Partial Class EMR_Vitals
 
         Dim _visitDate As Date
         Try
-            Dim _dt, _dtStato As New DataTable
+            Dim _dt As New DataTable
             Dim _dr() As DataRow
             Dim _clsDbFunctions As New ClassDbFunctions
 
@@ -308,8 +308,6 @@ Public Partial Class EMR_Vitals
 
                     Exit Sub
                 End If
-
-                Dim _srchCriteria As String = ""
 
                 _dt = _vitalBLL.RetrieveByVisitDate(Request("PT_No"), 5, _visitDate, "", "")
                 _dr = _dt.Select(" NA_SLNO='" & e.CommandArgument.ToString & "' AND NA_CODE='" & _NaCode.Value & "' ")
@@ -364,8 +362,6 @@ Public Partial Class EMR_Vitals
 
                     Exit Sub
                 End If
-
-                Dim _srchCriteria As String = ""
 
                 _dt = _vitalBLL.RetrieveByVisitDate(Request("PT_No"), 5, _visitDate, "", "")
                 _dr = _dt.Select(" NA_SLNO='" & e.CommandArgument.ToString & "' AND NA_CODE='" & _NaCode.Value & "' ")
@@ -431,7 +427,7 @@ Public Partial Class EMR_Vitals
     Protected Sub rptVitals2_ItemCommand(source As Object, e As System.Web.UI.WebControls.RepeaterCommandEventArgs) Handles rptVitals2.ItemCommand
         Dim _visitDate As Date
         Try
-            Dim _dt, _dtStato As New DataTable
+            Dim _dt As New DataTable
             Dim _dr() As DataRow
             Dim _clsDbFunctions As New ClassDbFunctions
 
@@ -443,8 +439,6 @@ Public Partial Class EMR_Vitals
 
                     Exit Sub
                 End If
-
-                Dim _srchCriteria As String = ""
 
                 _dt = _vitalBLL.RetrieveByVisitDate(Request("PT_No"), 5, _visitDate, "", "")
                 _dr = _dt.Select(" NA_SLNO='" & e.CommandArgument.ToString & "' AND NA_CODE='" & _NaCode.Value & "' ")
@@ -491,7 +485,6 @@ Public Partial Class EMR_Vitals
 
                     Exit Sub
                 End If
-                Dim _srchCriteria As String = ""
                 _dt = _vitalBLL.RetrieveByVisitDate(Request("PT_No"), 5, _visitDate, "", "")
                 _dr = _dt.Select(" NA_SLNO='" & e.CommandArgument.ToString & "' AND NA_CODE='" & _NaCode.Value & "' ")
 
@@ -556,7 +549,7 @@ Public Partial Class EMR_Vitals
                                          e As System.Web.UI.WebControls.RepeaterCommandEventArgs) Handles rptVitals3.ItemCommand
         Dim _visitDate As Date
         Try
-            Dim _dt, _dtStato As New DataTable
+            Dim _dt As New DataTable
             Dim _dr() As DataRow
             Dim _clsDbFunctions As New ClassDbFunctions
 
@@ -568,8 +561,6 @@ Public Partial Class EMR_Vitals
 
                     Exit Sub
                 End If
-
-                Dim _srchCriteria As String = ""
 
                 _dt = _vitalBLL.RetrieveByVisitDate(Request("PT_No"), 5, _visitDate, "", "")
                 _dr = _dt.Select(" NA_SLNO='" & e.CommandArgument.ToString & "' AND NA_CODE='" & _NaCode.Value & "' ")
@@ -616,7 +607,6 @@ Public Partial Class EMR_Vitals
 
                     Exit Sub
                 End If
-                Dim _srchCriteria As String = ""
                 _dt = _vitalBLL.RetrieveByVisitDate(Request("PT_No"), 5, _visitDate, "", "")
                 _dr = _dt.Select(" NA_SLNO='" & e.CommandArgument.ToString & "' AND NA_CODE='" & _NaCode.Value & "' ")
 
@@ -741,7 +731,6 @@ Public Partial Class EMR_Vitals
 
     Protected Sub rptVitals2_ItemDataBound(source As Object, e As System.Web.UI.WebControls.RepeaterItemEventArgs) Handles rptVitals2.ItemDataBound
         If e.Item.ItemType = ListItemType.AlternatingItem Or e.Item.ItemType = ListItemType.Item Then
-            Dim _NADate As String = (CType(e.Item.FindControl("hidDate"), HtmlInputHidden).Value)
 
             If CType(e.Item.FindControl("hidDate"), HtmlInputHidden).Value = Date.Today.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) And CType(e.Item.FindControl("hidUser"), HtmlInputHidden).Value = Session("UserCode").ToString Then
 
@@ -810,7 +799,6 @@ Public Partial Class EMR_Vitals
 
     Protected Sub rptVitals3_ItemDataBound(source As Object, e As System.Web.UI.WebControls.RepeaterItemEventArgs) Handles rptVitals3.ItemDataBound
         If e.Item.ItemType = ListItemType.AlternatingItem Or e.Item.ItemType = ListItemType.Item Then
-            Dim _NADate As String = (CType(e.Item.FindControl("hidDate"), HtmlInputHidden).Value)
 
             If CType(e.Item.FindControl("hidDate"), HtmlInputHidden).Value = Date.Today.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) And CType(e.Item.FindControl("hidUser"), HtmlInputHidden).Value = Session("UserCode").ToString Then
 
