@@ -8,108 +8,96 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control69() As System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputText
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputText
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputText
-        ctrl = tctrl
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputText
         ctrl.TemplateControl = Me
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
-        tctrl.Name = "txtComp9"
-        tctrl.MaxLength = 7
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl.Name = "txtComp9"
+        ctrl.MaxLength = 7
         
-        tctrl.ID = "txtComp9"
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
+        ctrl.ID = "txtComp9"
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
         Return ctrl
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control70() As System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputText
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputText
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputText
-        ctrl = tctrl
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputText
         ctrl.TemplateControl = Me
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
-        tctrl.Name = "txtComp10"
-        tctrl.MaxLength = 7
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl.Name = "txtComp10"
+        ctrl.MaxLength = 7
         
-        tctrl.ID = "txtComp10"
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
+        ctrl.ID = "txtComp10"
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
         Return ctrl
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control71() As System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputText
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputText
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputText
-        ctrl = tctrl
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputText
         ctrl.TemplateControl = Me
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
-        tctrl.Name = "txtComp11"
-        tctrl.MaxLength = 7
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl.Name = "txtComp11"
+        ctrl.MaxLength = 7
         
-        tctrl.ID = "txtComp11"
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
+        ctrl.ID = "txtComp11"
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
         Return ctrl
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control72() As System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputText
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputText
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputText
-        ctrl = tctrl
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputText
         ctrl.TemplateControl = Me
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
-        tctrl.Name = "txtComp12"
-        tctrl.MaxLength = 7
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl.Name = "txtComp12"
+        ctrl.MaxLength = 7
         
-        tctrl.ID = "txtComp12"
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
+        ctrl.ID = "txtComp12"
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
         Return ctrl
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control73() As System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputText
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputText
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputText
-        ctrl = tctrl
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputText
         ctrl.TemplateControl = Me
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
-        tctrl.Name = "txtComp13"
-        tctrl.MaxLength = 7
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl.Name = "txtComp13"
+        ctrl.MaxLength = 7
         
-        tctrl.ID = "txtComp13"
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
+        ctrl.ID = "txtComp13"
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
         Return ctrl
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control74() As System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputText
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputText
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputText
-        ctrl = tctrl
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputText
         ctrl.TemplateControl = Me
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
-        tctrl.Name = "txtComp14"
-        tctrl.MaxLength = 7
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl.Name = "txtComp14"
+        ctrl.MaxLength = 7
         
-        tctrl.ID = "txtComp14"
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
+        ctrl.ID = "txtComp14"
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: center")
         Return ctrl
     End Function
     
@@ -156,12 +144,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control79() As System.Web.UI.DataBoundLiteralControl
         Dim ctrl As System.Web.UI.DataBoundLiteralControl
-        Dim tctrl As System.Web.UI.DataBoundLiteralControl
-        tctrl = New System.Web.UI.DataBoundLiteralControl(2,1)
-        ctrl = tctrl
+        ctrl = New System.Web.UI.DataBoundLiteralControl(2,1)
         ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    ")
         ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    ")
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBind__control79
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control79
         Return ctrl
     End Function
     
@@ -176,12 +162,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control80() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hidDate"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control80
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hidDate"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control80
         Return ctrl
     End Function
     
@@ -196,12 +180,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control81() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHR"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control81
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHR"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control81
         Return ctrl
     End Function
     
@@ -216,12 +198,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control82() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHRMin"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control82
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHRMin"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control82
         Return ctrl
     End Function
     
@@ -236,12 +216,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control83() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHRMax"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control83
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHRMax"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control83
         Return ctrl
     End Function
     
@@ -256,12 +234,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control84() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHEADC"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control84
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHEADC"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control84
         Return ctrl
     End Function
     
@@ -276,12 +252,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control85() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHEADCMin"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control85
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHEADCMin"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control85
         Return ctrl
     End Function
     
@@ -296,12 +270,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control86() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHEADCMax"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control86
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHEADCMax"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control86
         Return ctrl
     End Function
     
@@ -316,12 +288,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control87() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnBirthWeight"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control87
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnBirthWeight"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control87
         Return ctrl
     End Function
     
@@ -336,12 +306,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control88() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnBirthWeightMin"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control88
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnBirthWeightMin"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control88
         Return ctrl
     End Function
     
@@ -356,12 +324,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control89() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnBirthWeightMax"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control89
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnBirthWeightMax"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control89
         Return ctrl
     End Function
     
@@ -376,12 +342,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control90() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnWaistC"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control90
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnWaistC"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control90
         Return ctrl
     End Function
     
@@ -396,12 +360,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control91() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnWaistCMin"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control91
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnWaistCMin"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control91
         Return ctrl
     End Function
     
@@ -416,12 +378,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control92() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnWaistCMax"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control92
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnWaistCMax"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control92
         Return ctrl
     End Function
     
@@ -436,12 +396,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control93() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHIPC"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control93
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHIPC"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control93
         Return ctrl
     End Function
     
@@ -456,12 +414,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control94() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHIPCMin"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control94
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHIPCMin"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control94
         Return ctrl
     End Function
     
@@ -476,12 +432,10 @@ Partial Public Class emr_vitals_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function __BuildControl__control95() As System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim tctrl As System.Web.UI.HtmlControls.HtmlInputHidden
-        tctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
-        ctrl = tctrl
-        CType(tctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        tctrl.ID = "hdnHIPCMax"
-        AddHandler tctrl.DataBinding, AddressOf Me.__DataBinding__control95
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdnHIPCMax"
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control95
         Return ctrl
     End Function
     

@@ -8,7 +8,6 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control162() As System.Web.UI.HtmlControls.HtmlTableCell
-            Dim result As System.Web.UI.HtmlControls.HtmlTableCell
             Dim cell As System.Web.UI.HtmlControls.HtmlTableCell = New System.Web.UI.HtmlControls.HtmlTableCell("td")
             cell.Align = "center"
             cell.NoWrap = True
@@ -17,18 +16,15 @@ Namespace ASP
             Dim literal As System.Web.UI.DataBoundLiteralControl = __BuildControl__control163()
             Dim parser As System.Web.UI.IParserAccessor = cell
             parser.AddParsedSubObject(literal)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control165() As System.Web.UI.DataBoundLiteralControl
-            Dim result As System.Web.UI.DataBoundLiteralControl
             Dim literal As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(2, 1)
             literal.SetStaticString(1, vbCrLf & "                                    ")
             AddHandler literal.DataBinding, AddressOf __DataBind__control165
-            result = literal
-            Return result
+            Return literal
         End Function
 
         Public Sub __DataBind__control165(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -40,13 +36,11 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control166() As System.Web.UI.HtmlControls.HtmlInputHidden
-            Dim result As System.Web.UI.HtmlControls.HtmlInputHidden
             Dim hidden As System.Web.UI.HtmlControls.HtmlInputHidden = New System.Web.UI.HtmlControls.HtmlInputHidden()
             CType(hidden, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
             hidden.ID = "hidUser"
             AddHandler hidden.DataBinding, AddressOf __DataBinding__control166
-            result = hidden
-            Return result
+            Return hidden
         End Function
 
         Public Sub __DataBinding__control166(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -58,13 +52,11 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control167() As System.Web.UI.HtmlControls.HtmlInputHidden
-            Dim result As System.Web.UI.HtmlControls.HtmlInputHidden
             Dim hidden As System.Web.UI.HtmlControls.HtmlInputHidden = New System.Web.UI.HtmlControls.HtmlInputHidden()
             CType(hidden, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
             hidden.ID = "hidNaCode"
             AddHandler hidden.DataBinding, AddressOf __DataBinding__control167
-            result = hidden
-            Return result
+            Return hidden
         End Function
 
         Public Sub __DataBinding__control167(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -76,7 +68,6 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control164() As System.Web.UI.HtmlControls.HtmlTableCell
-            Dim result As System.Web.UI.HtmlControls.HtmlTableCell
             Dim cell As System.Web.UI.HtmlControls.HtmlTableCell = New System.Web.UI.HtmlControls.HtmlTableCell("td")
             cell.Align = "center"
             cell.NoWrap = True
@@ -91,39 +82,33 @@ Namespace ASP
             codeHidden = __BuildControl__control167()
             parser.AddParsedSubObject(codeHidden)
             parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                "))
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control168() As System.Web.UI.HtmlControls.HtmlTableCell
-            Dim result As System.Web.UI.HtmlControls.HtmlTableCell
             Dim cell As System.Web.UI.HtmlControls.HtmlTableCell = New System.Web.UI.HtmlControls.HtmlTableCell("td")
             cell.Align = "center"
             cell.NoWrap = True
             CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead")
             Dim parser As System.Web.UI.IParserAccessor = cell
             parser.AddParsedSubObject(New System.Web.UI.LiteralControl("&nbsp;"))
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control169() As System.Web.UI.HtmlControls.HtmlTableCell
-            Dim result As System.Web.UI.HtmlControls.HtmlTableCell
             Dim cell As System.Web.UI.HtmlControls.HtmlTableCell = New System.Web.UI.HtmlControls.HtmlTableCell("td")
             cell.Align = "center"
             cell.NoWrap = True
             CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead")
             Dim parser As System.Web.UI.IParserAccessor = cell
             parser.AddParsedSubObject(New System.Web.UI.LiteralControl("&nbsp;"))
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control171() As System.Web.UI.WebControls.ImageButton
-            Dim result As System.Web.UI.WebControls.ImageButton
             Dim button As System.Web.UI.WebControls.ImageButton = New System.Web.UI.WebControls.ImageButton()
             button.ApplyStyleSheetSkin(Me)
             button.ID = "ImgCopy"
@@ -133,8 +118,7 @@ Namespace ASP
             button.ToolTip = "Copy Row"
             button.CommandName = "CopyRow"
             AddHandler button.DataBinding, AddressOf __DataBinding__control171
-            result = button
-            Return result
+            Return button
         End Function
 
         Public Sub __DataBinding__control171(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -146,7 +130,6 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control170() As System.Web.UI.HtmlControls.HtmlTableCell
-            Dim result As System.Web.UI.HtmlControls.HtmlTableCell
             Dim cell As System.Web.UI.HtmlControls.HtmlTableCell = New System.Web.UI.HtmlControls.HtmlTableCell("td")
             cell.Align = "left"
             cell.NoWrap = True
@@ -157,8 +140,7 @@ Namespace ASP
             copyButton = __BuildControl__control171()
             parser.AddParsedSubObject(copyButton)
             parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                "))
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -190,13 +172,11 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control132() As System.Web.UI.HtmlControls.HtmlTableRow
-            Dim result As System.Web.UI.HtmlControls.HtmlTableRow
             Dim row As System.Web.UI.HtmlControls.HtmlTableRow = New System.Web.UI.HtmlControls.HtmlTableRow()
             row.TemplateControl = Me
             row.ID = "trvital"
             __BuildControl__control133(row.Cells)
-            result = row
-            Return result
+            Return row
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -217,20 +197,17 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlrptVitals3() As System.Web.UI.WebControls.Repeater
-            Dim result As System.Web.UI.WebControls.Repeater
             Dim repeater As System.Web.UI.WebControls.Repeater = New System.Web.UI.WebControls.Repeater()
             rptVitals3 = repeater
             repeater.HeaderTemplate = New System.Web.UI.CompiledTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf __BuildControl__control125))
             repeater.ItemTemplate = New System.Web.UI.CompiledTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf __BuildControl__control131))
             repeater.FooterTemplate = New System.Web.UI.CompiledTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf __BuildControl__control172))
             repeater.ID = "rptVitals3"
-            result = repeater
-            Return result
+            Return repeater
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlbtSave() As System.Web.UI.WebControls.Button
-            Dim result As System.Web.UI.WebControls.Button
             Dim button As System.Web.UI.WebControls.Button = New System.Web.UI.WebControls.Button()
             btSave = button
             button.TemplateControl = Me
@@ -240,8 +217,7 @@ Namespace ASP
             button.Text = "Save & Continue [Alt+S]"
             CType(button, System.Web.UI.IAttributeAccessor).SetAttribute("style", "height:30px;")
             button.UseSubmitBehavior = False
-            result = button
-            Return result
+            Return button
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -256,18 +232,15 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlUpdPanel() As System.Web.UI.UpdatePanel
-            Dim result As System.Web.UI.UpdatePanel
             Dim panel As System.Web.UI.UpdatePanel = New System.Web.UI.UpdatePanel()
             UpdPanel = panel
             panel.ContentTemplate = New System.Web.UI.CompiledTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf __BuildControl__control173))
             panel.ID = "UpdPanel"
-            result = panel
-            Return result
+            Return panel
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlVitals() As System.Web.UI.HtmlControls.HtmlForm
-            Dim result As System.Web.UI.HtmlControls.HtmlForm
             Dim form As System.Web.UI.HtmlControls.HtmlForm = New System.Web.UI.HtmlControls.HtmlForm()
             Vitals = form
             form.ID = "Vitals"
@@ -311,8 +284,7 @@ Namespace ASP
             panel = __BuildControlUpdPanel()
             parser.AddParsedSubObject(panel)
             parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "            </div>" & vbCrLf & "    "))
-            result = form
-            Return result
+            Return form
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
